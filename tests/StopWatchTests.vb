@@ -11,6 +11,13 @@ Public Class StopWatchTests
         Return frm
     End Function
 
+    ''' <summary>Closes the form and returns what it left in its Config.xml, which is then deleted.</summary>
+    Private Shared Function CloseStopWatch(frm As MyStopWatch) As String
+        frm.Close()
+        CloseStopWatch = File.ReadAllText(frm.sConfigPath)
+        File.Delete(frm.sConfigPath)
+    End Function
+
     Private Shared Sub Pump(iMilliseconds As Integer)
         Dim swWait As Stopwatch = Stopwatch.StartNew()
         While swWait.ElapsedMilliseconds < iMilliseconds
@@ -43,8 +50,7 @@ Public Class StopWatchTests
         btStart.PerformClick()
         Pump(200)
         Assert.InRange((TimeSpan.Parse(lblTime.Text) - TimeSpan.Parse(sPaused)).TotalMilliseconds, 1, 500)
-        frm.Close()
-        File.Delete(frm.sConfigPath)
+        CloseStopWatch(frm)
     End Sub
 
     <Fact>
@@ -63,8 +69,7 @@ Public Class StopWatchTests
         ' Reset while stopped is harmless.
         btStop.PerformClick()
         Assert.Equal(ZERO, lblTime.Text)
-        frm.Close()
-        File.Delete(frm.sConfigPath)
+        CloseStopWatch(frm)
     End Sub
 
     <Fact>
@@ -75,18 +80,14 @@ Public Class StopWatchTests
         Assert.Null(frm.GetKey("Crono_Z"))
 
         frm.Location = New Point(210, 150)
-        frm.Close()
         Dim xmlSaved As New Xml.XmlDocument
-        xmlSaved.Load(frm.sConfigPath)
+        xmlSaved.LoadXml(CloseStopWatch(frm))
         Assert.Equal("210", xmlSaved.SelectSingleNode("//*[@key='Crono_X']/@value").Value)
         Assert.Equal("150", xmlSaved.SelectSingleNode("//*[@key='Crono_Y']/@value").Value)
-        File.Delete(frm.sConfigPath)
 
         Const NO_POSITION As String = "<config><add key=""Other"" value=""1"" /></config>"
         frm = ShowStopWatch(NO_POSITION)
         frm.Location = New Point(210, 150)
-        frm.Close()
-        Assert.Equal(NO_POSITION, File.ReadAllText(frm.sConfigPath))
-        File.Delete(frm.sConfigPath)
+        Assert.Equal(NO_POSITION, CloseStopWatch(frm))
     End Sub
 End Class
