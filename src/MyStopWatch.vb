@@ -10,7 +10,7 @@ Public Class MyStopWatch
             ' Truncates milliseconds to hundredths, e.g. 987 ms gives "987", then "98".
             Dim elapsedTime As String = Mid(ts.Milliseconds.ToString("000"), 1, 2)
             elapsedTime = elapsedTime.PadRight(2, "0")
-            Dim shora As String = String.Format("{0:00}:{1:00}:{2:00}.{3:00}", ts.Hours, ts.Minutes, ts.Seconds, elapsedTime)
+            Dim shora As String = String.Format("{0:00}:{1:00}:{2:00}.{3:00}", Math.Floor(ts.TotalHours), ts.Minutes, ts.Seconds, elapsedTime)
             Console.WriteLine("RunTime " + shora)
             lblTime.Text = shora
             Application.DoEvents()
