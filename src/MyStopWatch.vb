@@ -8,9 +8,9 @@ Public Class MyStopWatch
         Try
             Dim ts As TimeSpan = swCrono.Elapsed
             ' Truncates milliseconds to hundredths, e.g. 987 ms gives "987", then "98".
-            Dim elapsedTime As String = Mid(ts.Milliseconds.ToString("000"), 1, 2)
-            elapsedTime = elapsedTime.PadRight(2, "0")
-            Dim shora As String = String.Format("{0:00}:{1:00}:{2:00}.{3:00}", Math.Floor(ts.TotalHours), ts.Minutes, ts.Seconds, elapsedTime)
+            Dim sHundredths As String = Mid(ts.Milliseconds.ToString("000"), 1, 2)
+            sHundredths = sHundredths.PadRight(2, "0")
+            Dim shora As String = String.Format("{0:00}:{1:00}:{2:00}.{3:00}", Math.Floor(ts.TotalHours), ts.Minutes, ts.Seconds, sHundredths)
             Console.WriteLine("RunTime " + shora)
             lblTime.Text = shora
             Application.DoEvents()
